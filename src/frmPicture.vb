@@ -1,0 +1,16 @@
+Public Class frmPicture
+
+  Private Sub frmPicture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+  Handles MyBase.Load
+
+    ' Tag holds the path of the pair's picture.
+    Me.picPicture.Image = Image.FromFile(Me.Tag.ToString)
+
+  End Sub
+
+  Private Sub btnClose_Click(ByVal sender As System.Object, _
+  ByVal e As System.EventArgs) Handles btnClose.Click
+    Me.Close()
+  End Sub
+
+End Class
