@@ -53,8 +53,8 @@ Module Helpers
 
     ''' <summary>
     ''' Runs act. Each modal window that opens meanwhile is described, or played with moves if it
-    ''' is a game, then closed with its own button where it has one. Returns the descriptions in
-    ''' the order the windows opened.
+    ''' is a game, then closed with its own button where it has one (or else, and then said). Returns
+    ''' the descriptions in the order the windows opened.
     ''' </summary>
     Function Answered(ByVal act As Action, Optional ByVal moves As Action(Of frmMain) = Nothing) As List(Of String)
         Dim said As New List(Of String)
@@ -74,11 +74,13 @@ Module Helpers
                         Else
                             said.Add(Describe(shown))
                         End If
+                        Dim closing As Boolean = False
+                        AddHandler shown.FormClosing, Sub() closing = True
                         If shown.Controls.ContainsKey("btnClose") Then
                             CType(shown.Controls("btnClose"), Button).PerformClick()
-                        Else
-                            shown.Close()
+                            If Not closing Then said.Add(shown.Name & " stays open")
                         End If
+                        If Not closing Then shown.Close()
                     End If
                 Next
             End Sub
