@@ -229,6 +229,7 @@ Public Class frmMain
         Dim Frm As Form
         Dim i As Integer = Replace(pic.Name, "picCard", "")
 
+        If pic.Image IsNot Nothing Then pic.Image.Dispose()
         pic.Image = Image.FromFile(Card_List(i)) 'カードをめくる処理
         pic.BackColor = Color.White
 
@@ -241,6 +242,8 @@ Public Class frmMain
             Omote(1) = i 'めくったカードの数字を動的配列に格納
             'どちらも同じ数字だったらならば処理
             If Card_List(Omote(0)) = Card_List(Omote(1)) Then
+                DirectCast(pnlMat.Controls.Item("picCard" & Omote(0)), PictureBox).Image.Dispose()
+                pic.Image.Dispose()
                 pnlMat.Controls.Remove(pnlMat.Controls.Item("picCard" & Omote(0)))
                 pnlMat.Controls.Remove(pnlMat.Controls.Item("picCard" & Omote(1)))
                 Frm = New frmPicture
@@ -295,9 +298,11 @@ Public Class frmMain
                     Me.Close()
                 End If
             Else 'ならなかった処理
+                pic.Image.Dispose()
                 pic.Image = Nothing
                 pic.BackColor = Card_Color
                 With DirectCast(pnlMat.Controls.Item("picCard" & Omote(0)), PictureBox)
+                    .Image.Dispose()
                     .Image = Nothing
                     .BackColor = Card_Color
                 End With

@@ -8,6 +8,11 @@ Public Class frmPicture
 
   End Sub
 
+  Private Sub frmPicture_FormClosed(ByVal sender As System.Object, _
+  ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Me.picPicture.Image.Dispose()
+  End Sub
+
   Private Sub btnClose_Click(ByVal sender As System.Object, _
   ByVal e As System.EventArgs) Handles btnClose.Click
     Me.Close()

@@ -55,7 +55,11 @@ Public Class frmTitle
         '-------------------------------------------
         '  ファイルのリストを取得
         '-------------------------------------------
-        Get_File(txtPath.Text, Picture_List)
+        Try
+            Get_File(txtPath.Text, Picture_List)
+        Catch ex As UnauthorizedAccessException
+            ' 読み取り権限のないフォルダは画像なしとする
+        End Try
 
         '------------------------------------------
         '  総ファイル数を表示
@@ -89,7 +93,11 @@ Public Class frmTitle
         '-------------------------------------------
         For Each D In DirInfo.GetDirectories()
             ' Subfolders are searched recursively, before this folder's own files.
-            Get_File(D.FullName, List)
+            Try
+                Get_File(D.FullName, List)
+            Catch ex As UnauthorizedAccessException
+                ' 読み取り権限のないフォルダは飛ばす
+            End Try
         Next
 
         '-------------------------------------------
@@ -173,11 +181,11 @@ Public Class frmTitle
         End If
 
         ' Each pair needs its own picture, so the count cannot exceed the pictures found.
-        If CInt(txtUsePictureCount.Text) > Picture_List.Count Then
+        If Math.Round(CDbl(txtUsePictureCount.Text)) > Picture_List.Count Then
             Return
         End If
 
-        If CInt(txtUsePictureCount.Text) < 1 Then
+        If Math.Round(CDbl(txtUsePictureCount.Text)) < 1 Then
             Return
         End If
 

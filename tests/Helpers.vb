@@ -17,6 +17,21 @@ Module Helpers
         Return folder
     End Function
 
+    Private Declare Function seteuid Lib "libc" (ByVal uid As Integer) As Integer
+
+    ''' <summary>
+    ''' Runs act as the user nobody while the tests run as root, who could read any folder, so that
+    ''' a folder without read rights stays closed to the code as it is to a player.
+    ''' </summary>
+    Sub AsPlayer(ByVal act As Action)
+        seteuid(65534)
+        Try
+            act()
+        Finally
+            seteuid(0)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Deals one card a letter of layout, the same letter the same picture, as frmTitle leaves
     ''' Card_List (Mode and the players are the caller's), and runs the game window modally as

@@ -14,17 +14,23 @@ Public Class TitleTests
     End Sub
 
     <Fact>
-    Public Sub FolderButtonCountsListedPicturesInSubfoldersAndKeepsTheCountForAMissingFolder()
+    Public Sub FolderButtonCountsListedPicturesInReadableSubfoldersAndKeepsTheCountForAMissingFolder()
         Using title As New frmTitle
             title.Show()
             title.txtPath.Text = NewFolder("a.jpg", "b.JPG", "sub/c.gif", "sub/deeper/d.png", "e.bmp",
-                                           "f.Jpg", "g.jpeg", "h.PNG", "i.txt")
-            title.btnPicture.PerformClick()
+                                           "f.Jpg", "g.jpeg", "h.PNG", "i.txt", "sub/denied/j.png")
+            Dim denied As String = IO.Path.Combine(title.txtPath.Text, "sub", "denied")
+            Process.Start("chmod", "000 """ & denied & """").WaitForExit()
+            AsPlayer(Sub() title.btnPicture.PerformClick())
             Assert.Equal("5", title.lblAllPictureCount.Text)
 
             title.txtPath.Text = IO.Path.Combine(title.txtPath.Text, "missing")
             title.btnPicture.PerformClick()
             Assert.Equal("5", title.lblAllPictureCount.Text)
+
+            title.txtPath.Text = denied
+            AsPlayer(Sub() title.btnPicture.PerformClick())
+            Assert.Equal("0", title.lblAllPictureCount.Text)
         End Using
     End Sub
 
@@ -57,7 +63,7 @@ Public Class TitleTests
 
             title.txtPath.Text = NewFolder(Enumerable.Range(1, 29).Select(Function(n) n & ".png").ToArray())
             title.btnPicture.PerformClick()
-            For Each count As String In {"二", "30", "0", "29"}
+            For Each count As String In {"二", "30", "0", "29", "99999999999", "-99999999999"}
                 title.txtUsePictureCount.Text = count
                 Rejected(title)
             Next
