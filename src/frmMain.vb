@@ -28,7 +28,7 @@ Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'カードシートの生成
-        Dim i, Random, l_bar As Integer
+        Dim i, t_bar, l_bar As Integer
         'アルバムの写真の数
         Dim Card_Total As Integer = Card_List.Count
         'アルバムの写真の数の平方根をとる
@@ -47,7 +47,7 @@ Public Class frmMain
         pnlMat.Size = New Size((CARD_WIDTH + YOHAKU) * 7 + YOHAKU, (CARD_HEIGHT + YOHAKU) * 8 + YOHAKU)
         'センタリング用変数の定義
         l_bar = (pnlMat.Width - (CARD_WIDTH + YOHAKU) * Column_Count - YOHAKU) \ 2
-        Random = (pnlMat.Height - (CARD_HEIGHT + YOHAKU) * Row_Count - YOHAKU) \ 2
+        t_bar = (pnlMat.Height - (CARD_HEIGHT + YOHAKU) * Row_Count - YOHAKU) \ 2
 
         pnlStatus.Left = pnlMat.Left + pnlMat.Width + YOHAKU
 
@@ -64,7 +64,7 @@ Public Class frmMain
                 .Width = CARD_WIDTH
                 .Height = CARD_HEIGHT
                 .Left = (.Width + YOHAKU) * (i Mod Column_Count) + YOHAKU + l_bar
-                .Top = (.Height + YOHAKU) * (i \ Column_Count) + YOHAKU + Random
+                .Top = (.Height + YOHAKU) * (i \ Column_Count) + YOHAKU + t_bar
                 .SizeMode = PictureBoxSizeMode.Zoom
                 .BorderStyle = BorderStyle.FixedSingle
                 .Visible = True
