@@ -422,9 +422,8 @@ Public Class frmMain
     End Sub
     Private Sub 一枚目セオリー()
         Dim k As Integer
-        Dim KoikasonIchi As Integer
-        Dim SentakushiR_Named As New ArrayList
-        Dim Card_Listd As ArrayList = Card_List
+        Dim Index As Integer
+        Dim Sentakushi As New ArrayList
         Dim pic As PictureBox
         Dim rand As Random = New Random
 
@@ -433,7 +432,7 @@ Public Class frmMain
         For Each key_d As String In Already.Keys
             For Each key_dd As String In Already.Keys
                 If Not key_d = key_dd Then
-                    If Card_Listd(Already(key_d)) = Card_Listd(Already(key_dd)) Then
+                    If Card_List(Already(key_d)) = Card_List(Already(key_dd)) Then
                         pic = pnlMat.Controls("picCard" & Already(key_d))
                         pic_k = pic
                         Judge(pic)
@@ -446,42 +445,41 @@ Public Class frmMain
         ' The last control is lblWaku, so the loop stops one short of it.
         For k = 0 To pnlMat.Controls.Count - 2
             pic = DirectCast(pnlMat.Controls.Item(k), PictureBox)
-            KoikasonIchi = Replace(pic.Name, "picCard", "")
+            Index = Replace(pic.Name, "picCard", "")
             Dim Misetadeshita As Boolean '見せたことのあるカード
             Misetadeshita = False
             For Each key As String In Already.Keys
-                If KoikasonIchi = Already(key) Then
+                If Index = Already(key) Then
                     Misetadeshita = True
                     Exit For
                 End If
             Next
             If Misetadeshita = False Then
-                SentakushiR_Named.Add(KoikasonIchi)
+                Sentakushi.Add(Index)
             End If
         Next
-        KoikasonIchi = rand.Next(SentakushiR_Named.Count)
-        pic = pnlMat.Controls.Item("picCard" & SentakushiR_Named.Item(KoikasonIchi))
+        Index = rand.Next(Sentakushi.Count)
+        pic = pnlMat.Controls.Item("picCard" & Sentakushi.Item(Index))
         pic_k = pic
         Judge(pic)
     End Sub
 
     Private Sub 二枚目セオリー()
         Dim k As Integer
-        Dim KoikasonIchi As Integer
-        Dim SentakushiR_Named As New ArrayList
-        Dim Card_Listd As ArrayList = Card_List
+        Dim Index As Integer
+        Dim Sentakushi As New ArrayList
         Dim pic As PictureBox
         Dim rand As Random = New Random
 
         ' pic_k was set by whichever first-card routine ran, since Computer(1) always runs before
         ' Computer(2).
-        KoikasonIchi = Replace(pic_k.Name, "picCard", "")
+        Index = Replace(pic_k.Name, "picCard", "")
 
         For Each key As String In Already.Keys
             pic = DirectCast(pnlMat.Controls.Item("picCard" & Already(key)), PictureBox)
             ' Already also holds the first card itself, so it is skipped here.
             If Not pic Is pic_k Then
-                If Card_Listd(KoikasonIchi) = Card_Listd(Already(key)) Then
+                If Card_List(Index) = Card_List(Already(key)) Then
                     Judge(pic)
                     Exit Sub
                 End If
@@ -491,22 +489,22 @@ Public Class frmMain
         ' Judge has already added the first card to Already, so pic_k never enters this list.
         For k = 0 To pnlMat.Controls.Count - 2
             pic = DirectCast(pnlMat.Controls.Item(k), PictureBox)
-            KoikasonIchi = Replace(pic.Name, "picCard", "")
+            Index = Replace(pic.Name, "picCard", "")
             Dim Misetadeshita As Boolean '見せたことのあるカード
             Misetadeshita = False
             For Each key As String In Already.Keys
-                If KoikasonIchi = Already(key) Then
+                If Index = Already(key) Then
                     Misetadeshita = True
                     Exit For
                 End If
             Next
             If Misetadeshita = False Then
-                SentakushiR_Named.Add(KoikasonIchi)
+                Sentakushi.Add(Index)
             End If
         Next
 
-        KoikasonIchi = rand.Next(SentakushiR_Named.Count)
-        pic = pnlMat.Controls.Item("picCard" & SentakushiR_Named.Item(KoikasonIchi))
+        Index = rand.Next(Sentakushi.Count)
+        pic = pnlMat.Controls.Item("picCard" & Sentakushi.Item(Index))
         Judge(pic)
     End Sub
 End Class
