@@ -158,8 +158,8 @@ Public Class frmTitle
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
 
 
-        Dim Target_Data_1 As String
-        Dim Target_Data_2 As String
+        Dim Target_Data_1 As Integer
+        Dim Target_Data_2 As Integer
         Dim Work_Name As String
         Dim MainForm As frmMain
         Dim Cnt As Integer
@@ -259,9 +259,9 @@ Public Class frmTitle
             Target_Data_1 = Ran.Next(Picture_List.Count)
             Target_Data_2 = Ran.Next(Picture_List.Count)
 
-            Work_Name = Picture_List(CInt(Target_Data_1))
-            Picture_List(CInt(Target_Data_1)) = Picture_List(CInt(Target_Data_2))
-            Picture_List(CInt(Target_Data_2)) = Work_Name
+            Work_Name = Picture_List(Target_Data_1)
+            Picture_List(Target_Data_1) = Picture_List(Target_Data_2)
+            Picture_List(Target_Data_2) = Work_Name
 
         Next
 
@@ -279,9 +279,9 @@ Public Class frmTitle
             Target_Data_1 = Ran.Next(Card_List.Count)
             Target_Data_2 = Ran.Next(Card_List.Count)
 
-            Work_Name = Card_List(CInt(Target_Data_1))
-            Card_List(CInt(Target_Data_1)) = Card_List(CInt(Target_Data_2))
-            Card_List(CInt(Target_Data_2)) = Work_Name
+            Work_Name = Card_List(Target_Data_1)
+            Card_List(Target_Data_1) = Card_List(Target_Data_2)
+            Card_List(Target_Data_2) = Work_Name
 
         Next
 
